@@ -9,14 +9,18 @@ Public Class Launcher
         Dim secDir As String = My.Computer.FileSystem.CurrentDirectory & "/config.cfg"
         Dim outputRes As String()
 
+        output = ressel
+        ' Splits on "x" or "X": "1366x768" gives {"1366", "768"}. Text that doesn't give two parts
+        ' is refused before anything is deleted or written, and the tip shows the format.
+        outputRes = output.Split("x"c, "X"c)
+        If outputRes.Length <> 2 Then
+            ResTip.Show(ResTip.GetToolTip(ResBox), ResBox)
+            Exit Sub
+        End If
+
         If File.Exists(firstDir) Then
             My.Computer.FileSystem.DeleteFile(firstDir)
         End If
-
-        output = ressel
-        ' Splits only on lowercase "x": "1366x768" gives {"1366", "768"}. Text without it yields
-        ' one element, so outputRes(1) throws after the file is partly written.
-        outputRes = output.Split("x"c)
 
         ' UTF-8 without a byte-order mark, so the file begins exactly with the "--" header.
         Dim encoding As New UTF8Encoding(False)

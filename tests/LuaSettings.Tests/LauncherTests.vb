@@ -55,14 +55,9 @@ Public Class LauncherTests
 
     <Theory>
     <InlineData(True, "1366x768", "resWidth=1366|resHeight=768|fullscreen=true|effectsEnabled=true|raysEnabled=true|windEnabled=true|windRes=High")>
-    <InlineData(False, "800x600", "resWidth=800|resHeight=600|fullscreen=false|effectsEnabled=false|raysEnabled=false|windEnabled=false")>
+    <InlineData(False, "1600X900", "resWidth=1600|resHeight=900|fullscreen=false|effectsEnabled=false|raysEnabled=false|windEnabled=false")>
     Public Sub LaunchWritesConfigAndStartsTheGame(allOn As Boolean, resolution As String, expected As String)
-        Dim home = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", home)
-        Dim config = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Cubicle(dev)", "config.cfg")
-        Directory.CreateDirectory(Path.GetDirectoryName(config))
-        File.WriteAllText(config, "from an earlier launch")
-        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Dim config = EarlierConfig()
 
         Item(Of ComboBox)("ResBox").Text = resolution
         For Each name In {"FullCheck", "EffectsCheck", "RaysCheck", "WindCheck"}
@@ -74,4 +69,25 @@ Public Class LauncherTests
         Assert.Equal("--Cubicle Configuration File" & Environment.NewLine & expected.Replace("|", Environment.NewLine),
                      File.ReadAllText(config))
     End Sub
+
+    <Fact>
+    Public Sub LaunchRefusesAResolutionWithoutTwoParts()
+        Dim config = EarlierConfig()
+        Item(Of ComboBox)("ResBox").Text = "1366"
+        Item(Of Button)("Launch").PerformClick()
+
+        Assert.Equal("from an earlier launch", File.ReadAllText(config))
+        Assert.False(File.Exists("config.cfg"))
+        Assert.True(form.Visible)
+    End Sub
+
+    Private Function EarlierConfig() As String
+        Dim home = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", home)
+        Dim config = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Cubicle(dev)", "config.cfg")
+        Directory.CreateDirectory(Path.GetDirectoryName(config))
+        File.WriteAllText(config, "from an earlier launch")
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Return config
+    End Function
 End Class
