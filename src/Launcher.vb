@@ -3,16 +3,13 @@ Imports System.Text
 
 Public Class Launcher
     Private Sub Launch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Launch.Click
-        Dim ressel As String = ResBox.Text
-        Dim output As String
         Dim firstDir As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "/Cubicle(dev)/config.cfg"
         Dim secDir As String = My.Computer.FileSystem.CurrentDirectory & "/config.cfg"
         Dim outputRes As String()
 
-        output = ressel
         ' Splits on "x" or "X": "1366x768" gives {"1366", "768"}. Text that doesn't give two parts
         ' is refused before anything is deleted or written, and the tip shows the format.
-        outputRes = output.Split("x"c, "X"c)
+        outputRes = ResBox.Text.Split("x"c, "X"c)
         If outputRes.Length <> 2 Then
             ResTip.Show(ResTip.GetToolTip(ResBox), ResBox)
             Exit Sub
