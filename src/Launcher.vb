@@ -4,7 +4,7 @@ Imports System.Text
 Public Class Launcher
     Private Sub Launch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Launch.Click
         Dim configPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "/Cubicle(dev)/config.cfg"
-        Dim draftPath As String = My.Computer.FileSystem.CurrentDirectory & "/config.cfg"
+        Dim secDir As String = My.Computer.FileSystem.CurrentDirectory & "/config.cfg"
         Dim outputRes As String()
 
         ' Splits on "x" or "X": "1366x768" gives {"1366", "768"}. Text that doesn't give two parts
@@ -24,41 +24,41 @@ Public Class Launcher
 
         ' Append is False only here, so leftovers from an earlier run are cleared; every later
         ' write appends.
-        My.Computer.FileSystem.WriteAllText(draftPath, "--Cubicle Configuration File", False, encoding)
-        My.Computer.FileSystem.WriteAllText(draftPath, Environment.NewLine, True, encoding)
-        My.Computer.FileSystem.WriteAllText(draftPath, "resWidth=" & outputRes(0), True, encoding)
-        My.Computer.FileSystem.WriteAllText(draftPath, Environment.NewLine, True, encoding)
-        My.Computer.FileSystem.WriteAllText(draftPath, "resHeight=" & outputRes(1), True, encoding)
-        My.Computer.FileSystem.WriteAllText(draftPath, Environment.NewLine, True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, "--Cubicle Configuration File", False, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, Environment.NewLine, True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, "resWidth=" & outputRes(0), True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, Environment.NewLine, True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, "resHeight=" & outputRes(1), True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, Environment.NewLine, True, encoding)
         If FullCheck.Checked Then
-            My.Computer.FileSystem.WriteAllText(draftPath, "fullscreen=true", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "fullscreen=true", True, encoding)
         Else
-            My.Computer.FileSystem.WriteAllText(draftPath, "fullscreen=false", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "fullscreen=false", True, encoding)
         End If
-        My.Computer.FileSystem.WriteAllText(draftPath, Environment.NewLine, True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, Environment.NewLine, True, encoding)
         If EffectsCheck.Checked Then
-            My.Computer.FileSystem.WriteAllText(draftPath, "effectsEnabled=true", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "effectsEnabled=true", True, encoding)
         Else
-            My.Computer.FileSystem.WriteAllText(draftPath, "effectsEnabled=false", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "effectsEnabled=false", True, encoding)
         End If
-        My.Computer.FileSystem.WriteAllText(draftPath, Environment.NewLine, True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, Environment.NewLine, True, encoding)
         If RaysCheck.Checked Then
-            My.Computer.FileSystem.WriteAllText(draftPath, "raysEnabled=true", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "raysEnabled=true", True, encoding)
         Else
-            My.Computer.FileSystem.WriteAllText(draftPath, "raysEnabled=false", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "raysEnabled=false", True, encoding)
         End If
-        My.Computer.FileSystem.WriteAllText(draftPath, Environment.NewLine, True, encoding)
+        My.Computer.FileSystem.WriteAllText(secDir, Environment.NewLine, True, encoding)
         ' windRes is written only when wind is enabled. No newline follows the last line.
         If WindCheck.Checked Then
-            My.Computer.FileSystem.WriteAllText(draftPath, "windEnabled=true", True, encoding)
-            My.Computer.FileSystem.WriteAllText(draftPath, Environment.NewLine, True, encoding)
-            My.Computer.FileSystem.WriteAllText(draftPath, "windRes=" & WindRes.Text, True, encoding)
-        Else : My.Computer.FileSystem.WriteAllText(draftPath, "windEnabled=false", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "windEnabled=true", True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, Environment.NewLine, True, encoding)
+            My.Computer.FileSystem.WriteAllText(secDir, "windRes=" & WindRes.Text, True, encoding)
+        Else : My.Computer.FileSystem.WriteAllText(secDir, "windEnabled=false", True, encoding)
         End If
 
         ' MoveFile does not overwrite by default, so the earlier delete of configPath is what lets a
         ' second launch succeed.
-        My.Computer.FileSystem.MoveFile(draftPath, configPath)
+        My.Computer.FileSystem.MoveFile(secDir, configPath)
 
         System.Diagnostics.Process.Start(My.Computer.FileSystem.CurrentDirectory & "/Cubicle.exe")
         Application.Exit()
